@@ -447,6 +447,7 @@ Public Class frmTyping
                     blnPromptPassword = False
                 End If
                 rst.Close()
+                chkDelete.Visible = True 'the name is checked, so its details may be deleted
                 If blnPromptPassword Then
                     txtPassword.Visible = True
                     lblPassword.Visible = True

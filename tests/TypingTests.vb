@@ -157,6 +157,31 @@ Public Class TypingTests
     End Sub
 
     <Fact>
+    Public Sub DeletingANamesDetailsNeedsTheDeletePassword()
+        AddRow("Passwords", "Person", "Ann", "Password", "")
+        AddRow("Results", "Person", "Ann", "Date", Now, "Words", "Practice makes perfect.")
+        AddRow("Results", "Person", "Bob", "Date", Now, "Words", "Practice makes perfect.")
+        strDelPassword = "zap"
+        Assert.False(frm.chkDelete.Visible)
+        LeaveName("Ann")
+        Assert.True(frm.chkDelete.Visible)
+        For Each strAnswer As String In {"nope", "zap"}
+            WhenShown("Confirm Deletion Password",
+                Sub(frmAsk)
+                    frmAsk.Controls.OfType(Of TextBox)().Single().Text = strAnswer
+                    frmAsk.AcceptButton.PerformClick()
+                End Sub)
+            If strAnswer = "nope" Then WhenShown("SimpleTyping", Sub(frmMessage) frmMessage.Close())
+            frm.chkDelete.Checked = True
+            Assert.False(frm.chkDelete.Checked)
+            'a wrong password deletes nothing
+            If strAnswer = "nope" Then Assert.Equal(3, Rows("Select * from Results", "Person").Count + Rows("Select * from Passwords", "Person").Count)
+        Next
+        Assert.Equal({"Bob"}, Rows("Select * from Results", "Person").Select(Function(objRow) objRow(0)))
+        Assert.Empty(Rows("Select * from Passwords", "Person"))
+    End Sub
+
+    <Fact>
     Public Sub HistoryListsTheLoggedResults()
         AddRow("Results", "Person", "Ann", "Date", Now, "Speed", 12.5, "Words", "Practice makes perfect.", "WordsPerMinute", 22.1, "Accuracy", 100)
         frm.btnHistory.PerformClick()
