@@ -214,6 +214,14 @@ Public Class TypingTests
     End Sub
 
     <Fact>
+    Public Sub HelpFileStandsBesideTheProgram()
+        'the file the Help menu opens from the program's folder, compiled with its topic
+        Dim bytHelp() As Byte = IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmTyping).Assembly.Location), "LearnTyping.chm"))
+        Assert.StartsWith("ITSF", Text.Encoding.ASCII.GetString(bytHelp))
+        Assert.Contains("/LearnTyping.htm", Text.Encoding.ASCII.GetString(bytHelp))
+    End Sub
+
+    <Fact>
     Public Sub StandInReadsDateLiteralsAndWritesBackTheChangedRow()
         'dates are kept to the second, so the #date# of the same second finds the row
         AddRow("Results", "Person", "Ann", "Date", New Date(2026, 1, 2, 3, 4, 5, 678), "Accuracy", 90)
