@@ -1,20 +1,14 @@
 'Stand-in for ADO (ADODB) over the Jet engine, which this machine does not have.
 'It hands the program's SQL on to SQLite through Mono.Data.Sqlite, with only the members the program calls.
-Imports System.Collections.Generic
-Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
 
 Namespace ADODB
     Public Enum CursorTypeEnum
-        adOpenForwardOnly = 0
-        adOpenKeyset = 1
         adOpenDynamic = 2
         adOpenStatic = 3
     End Enum
 
     Public Enum LockTypeEnum
         adLockReadOnly = 1
-        adLockPessimistic = 2
         adLockOptimistic = 3
     End Enum
 
