@@ -28,6 +28,21 @@ Public Class frmTyping
         Return Replace(strValue, "'", "''")
     End Function
 
+    Private Function HashPassword(strPassword As String, Optional strStored As String = "") As String
+        'only a salted hash of a password is kept; a stored hash gives the salt to check a password against it
+        Dim bytSalt(15) As Byte
+        If Len(strStored) = 0 Then
+            Security.Cryptography.RandomNumberGenerator.Create().GetBytes(bytSalt)
+        ElseIf InStr(strStored, ":") = 0 Then
+            Return strPassword 'a password kept before passwords were hashed is checked as it stands
+        Else
+            bytSalt = Convert.FromBase64String(Split(strStored, ":")(0))
+        End If
+        Using pbkHash As New Security.Cryptography.Rfc2898DeriveBytes(strPassword, bytSalt, 10000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return Convert.ToBase64String(bytSalt) & ":" & Convert.ToBase64String(pbkHash.GetBytes(32))
+        End Using
+    End Function
+
     Private Sub lstWords_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lstWords.SelectedIndexChanged
         If lstWords.SelectedIndex >= 0 Then
             blnBack = False
@@ -142,7 +157,7 @@ Public Class frmTyping
             dblEnd = ConvertMilliseconds(strEnd)
             txtTimeTaken.Text = Format((dblEnd - dblStart) / 1000, "######0.000")
             txtWPM.Text = Format(CDbl(txtwords.Text) / ((dblEnd - dblStart) / 1000 / 60), "###0.0")
-            dblAccuracy = ((Len(txtEntry.Text) - intError) / Len(txtEntry.Text)) * 100 'convert to a percentage
+            dblAccuracy = ((Len(strMaster) - intError) / Len(strMaster)) * 100 'convert to a percentage
             txtAccuracy.Text = Format(dblAccuracy, "###0.00")
             lblBest.Visible = True 'No longer only when the name is nominated.
             txtBestTime.Visible = True
@@ -258,7 +273,7 @@ Public Class frmTyping
         Dim strHrsMinSec As String
         strWork = Strings.Right(strTime, 12)
         strHrsMinSec = Mid(strTime, 10, 3)
-        ConvertMilliseconds = Convert.ToDouble(Mid(strWork, 10, 3)) + Convert.ToDouble((CDbl(Mid(strWork, 7, 2))) * 1000) + Convert.ToDouble((CDbl(Mid(strWork, 4, 2)) * 60 * 1000)) + Convert.ToDouble(CDbl(Strings.Left(strWork, 2)) * 60 * 60 * 1000)
+        ConvertMilliseconds = Convert.ToDouble(Mid(strWork, 10, 3)) + Convert.ToDouble((CDbl(Mid(strWork, 7, 2))) * 1000) + Convert.ToDouble((CDbl(Mid(strWork, 4, 2)) * 60 * 1000)) + Convert.ToDouble(CDbl(Strings.Left(strWork, 2)) * 60 * 60 * 1000) + DateSerial(Strings.Left(strTime, 4), Mid(strTime, 6, 2), Mid(strTime, 9, 2)).ToOADate() * 24 * 60 * 60 * 1000
     End Function
 
     Private Sub btnStop_Click(sender As System.Object, e As System.EventArgs) Handles btnRestart.Click
@@ -477,7 +492,7 @@ Public Class frmTyping
             lblVerify.Visible = False
             txtVerify.Visible = False
             rst = New ADODB.Recordset
-            strSQL = "Select * from Passwords where Person = '" & SqlText(strLoginName) & "'"
+            strSQL = "Select * from Passwords where Person = '" & SqlText(cboName.Text) & "'"
             rst.Open(strSQL, dcnSupport, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rst.EOF Then
                 'name not in the file; prompt for creation
@@ -491,15 +506,18 @@ Public Class frmTyping
                             rst.Fields("Person").Value = strLoginName
                             rst.Fields("Password").Value = ""
                             rst.Update()
+                            rst.Close()
                             Exit Sub
                         End If
                         'Now enter the new password
                         txtnewPassword.Text = txtPassword.Text
                         lblVerify.Visible = True
                         txtVerify.Visible = True
+                        rst.Close()
                         Exit Sub
                     End If
                 End If
+                rst.Close()
             Else 'entered password doesn't equal the file password. change it
                 If blnNew Then
                     'this is only enterd when you have created a new user and set a password. before you can visit the file again, then another password could be entered before the password is checked.
@@ -513,9 +531,15 @@ Public Class frmTyping
                         txtVerify.Visible = True
                         lblVerify.Visible = True
                         txtVerify.Focus()
-                    ElseIf rst.Fields("Password").Value <> txtPassword.Text Then
+                    ElseIf rst.Fields("Password").Value <> HashPassword(txtPassword.Text, rst.Fields("Password").Value) Then
                         MsgBox("Password does not match the one on file")
                         txtPassword.Text = ""
+                        strLoginName = "NoName" 'not logged in, so nothing is kept, changed or deleted under the name
+                        chkPassword.Checked = False
+                        chkDelete.Visible = False
+                    Else
+                        strLoginName = cboName.Text 'the password matches, so log in under the name
+                        chkDelete.Visible = True
                     End If
                 End If
                 rst.Close()
@@ -557,12 +581,12 @@ Public Class frmTyping
                 rst.AddNew()
                 blnNew = True 'remembers that this is a new password written for this person.
                 rst.Fields("Person").Value = strLoginName
-                rst.Fields("Password").Value = txtVerify.Text
+                rst.Fields("Password").Value = HashPassword(txtVerify.Text)
                 rst.Update()
             Else
                 blnNew = False
                 rst.Fields("Person").Value = strLoginName
-                rst.Fields("Password").Value = txtVerify.Text
+                rst.Fields("Password").Value = HashPassword(txtVerify.Text)
                 rst.Update()
             End If
             rst.Close()

@@ -42,7 +42,7 @@ Public Class TypingTests
         rst.Close()
     End Sub
 
-    'the keys a person presses, as txtEntry sees them; a wrong key is taken back with Backspace
+    'the keys a person presses, each added to what txtEntry holds; a wrong key is taken back with Backspace
     Private Sub TypeKeys(strPhrase As String, Optional strWrongKey As String = "")
         For intNo As Integer = 1 To Len(strPhrase)
             Threading.Thread.Sleep(5)
@@ -50,7 +50,7 @@ Public Class TypingTests
                 frm.txtEntry.Text = Strings.Left(strPhrase, 1) & strWrongKey
                 frm.txtEntry.Text = Strings.Left(strPhrase, 1)
             End If
-            frm.txtEntry.Text = Strings.Left(strPhrase, intNo)
+            frm.txtEntry.Text &= Mid(strPhrase, intNo, 1)
         Next
     End Sub
 
@@ -115,6 +115,12 @@ Public Class TypingTests
         Assert.Equal("95.65", frm.txtAccuracy.Text)
         'the first time is the best
         Assert.Equal(frm.txtTimeTaken.Text, frm.txtBestTime.Text)
+        'a phrase wider than the box scrolls as it is typed; the accuracy still counts the whole phrase
+        Dim strLong As String = String.Join(" ", Enumerable.Repeat("Practice makes perfect.", 12))
+        frm.lstWords.SelectedIndex = frm.lstWords.Items.Add(strLong)
+        TypeKeys(strLong, "x")
+        Assert.NotEqual(strLong, frm.txtEntry.Text)
+        Assert.Equal(Format((Len(strLong) - 1) / Len(strLong) * 100, "###0.00"), frm.txtAccuracy.Text)
     End Sub
 
     <Fact>
@@ -147,13 +153,28 @@ Public Class TypingTests
 
     <Fact>
     Public Sub ANameWithAPasswordAsksForIt()
-        AddRow("Passwords", "Person", "Ann", "Password", "secret")
+        AddRow("Passwords", "Person", "Ann", "Password", "")
         AddRow("Passwords", "Person", "Bob", "Password", "")
         LeaveName("Bob")
         Assert.False(frm.txtPassword.Visible)
+        'Ann sets a password, which is kept only as a hash
+        LeaveName("Ann")
+        frm.txtnewPassword.Text = "secret"
+        frm.txtVerify.Text = "secret"
+        Handle("txtVerify_Leave")
+        Assert.NotEqual("secret", Rows("Select * from Passwords where Person = 'Ann'", "Password").Single()(0))
         Handle("cboName_Enter")
         LeaveName("Ann")
         Assert.True(frm.txtPassword.Visible)
+        'a wrong password logs no one in; the right one logs in
+        WhenShown("SimpleTyping", Sub(frmMessage) frmMessage.Close())
+        frm.txtPassword.Text = "wrong"
+        Handle("txtPassword_Leave")
+        Assert.Equal("NoName", strLoginName)
+        Assert.False(frm.chkDelete.Visible)
+        frm.txtPassword.Text = "secret"
+        Handle("txtPassword_Leave")
+        Assert.Equal("Ann", strLoginName)
     End Sub
 
     <Fact>
