@@ -33,7 +33,7 @@ Partial Class frmTyping
         Me.btnRestart = New System.Windows.Forms.Button()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnStop = New System.Windows.Forms.Button()
         Me.btnAdd = New System.Windows.Forms.Button()
         Me.btnSave = New System.Windows.Forms.Button()
         Me.btnDelete = New System.Windows.Forms.Button()
@@ -171,16 +171,16 @@ Partial Class frmTyping
         Me.TextBox2.Size = New System.Drawing.Size(133, 20)
         Me.TextBox2.TabIndex = 8
         '
-        'Button1
+        'btnStop
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
-        Me.Button1.Location = New System.Drawing.Point(227, 308)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(33, 35)
-        Me.Button1.TabIndex = 10
-        Me.ToolTip.SetToolTip(Me.Button1, "Close the application")
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnStop.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnStop.Image = CType(resources.GetObject("btnStop.Image"), System.Drawing.Image)
+        Me.btnStop.Location = New System.Drawing.Point(227, 308)
+        Me.btnStop.Name = "btnStop"
+        Me.btnStop.Size = New System.Drawing.Size(33, 35)
+        Me.btnStop.TabIndex = 10
+        Me.ToolTip.SetToolTip(Me.btnStop, "Close the application")
+        Me.btnStop.UseVisualStyleBackColor = True
         '
         'btnAdd
         '
@@ -592,7 +592,7 @@ Partial Class frmTyping
         Me.Controls.Add(Me.btnDelete)
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.btnAdd)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnStop)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.btnRestart)
@@ -621,7 +621,7 @@ Partial Class frmTyping
     Friend WithEvents btnRestart As System.Windows.Forms.Button
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnStop As System.Windows.Forms.Button
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnDelete As System.Windows.Forms.Button

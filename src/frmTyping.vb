@@ -276,7 +276,7 @@ Public Class frmTyping
         ConvertMilliseconds = Convert.ToDouble(Mid(strWork, 10, 3)) + Convert.ToDouble((CDbl(Mid(strWork, 7, 2))) * 1000) + Convert.ToDouble((CDbl(Mid(strWork, 4, 2)) * 60 * 1000)) + Convert.ToDouble(CDbl(Strings.Left(strWork, 2)) * 60 * 60 * 1000) + DateSerial(Strings.Left(strTime, 4), Mid(strTime, 6, 2), Mid(strTime, 9, 2)).ToOADate() * 24 * 60 * 60 * 1000
     End Function
 
-    Private Sub btnStop_Click(sender As System.Object, e As System.EventArgs) Handles btnRestart.Click
+    Private Sub btnRestart_Click(sender As System.Object, e As System.EventArgs) Handles btnRestart.Click
         txtTimeTaken.Text = ""
         txtAccuracy.Text = ""
         BtnOk.Visible = False
@@ -299,7 +299,7 @@ Public Class frmTyping
         txtEntry.Text = ""
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnStop_Click(sender As System.Object, e As System.EventArgs) Handles btnStop.Click
         'do not save the words in the listbox.
         Me.Close()
         blnStopProgram = True
@@ -351,7 +351,7 @@ Public Class frmTyping
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTyping_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim rst As ADODB.Recordset
         Dim strSQL As String
         ScreenChange(Me)
