@@ -31,8 +31,8 @@ Partial Class frmTyping
         Me.txtTimeTaken = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnRestart = New System.Windows.Forms.Button()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.txtStartTime = New System.Windows.Forms.TextBox()
+        Me.txtStopTime = New System.Windows.Forms.TextBox()
         Me.btnStop = New System.Windows.Forms.Button()
         Me.btnAdd = New System.Windows.Forms.Button()
         Me.btnSave = New System.Windows.Forms.Button()
@@ -63,7 +63,7 @@ Partial Class frmTyping
         Me.lblBest = New System.Windows.Forms.Label()
         Me.txtBestTime = New System.Windows.Forms.TextBox()
         Me.btnTrophy = New System.Windows.Forms.Button()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrTrophy = New System.Windows.Forms.Timer(Me.components)
         Me.lblSize = New System.Windows.Forms.Label()
         Me.chkDelete = New System.Windows.Forms.CheckBox()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -153,23 +153,23 @@ Partial Class frmTyping
         Me.ToolTip.SetToolTip(Me.btnRestart, "Restart typing the sentence.")
         Me.btnRestart.UseVisualStyleBackColor = True
         '
-        'TextBox1
+        'txtStartTime
         '
-        Me.TextBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TextBox1.Enabled = False
-        Me.TextBox1.Location = New System.Drawing.Point(791, 345)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(135, 20)
-        Me.TextBox1.TabIndex = 7
+        Me.txtStartTime.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtStartTime.Enabled = False
+        Me.txtStartTime.Location = New System.Drawing.Point(791, 345)
+        Me.txtStartTime.Name = "txtStartTime"
+        Me.txtStartTime.Size = New System.Drawing.Size(135, 20)
+        Me.txtStartTime.TabIndex = 7
         '
-        'TextBox2
+        'txtStopTime
         '
-        Me.TextBox2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TextBox2.Enabled = False
-        Me.TextBox2.Location = New System.Drawing.Point(792, 371)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(133, 20)
-        Me.TextBox2.TabIndex = 8
+        Me.txtStopTime.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtStopTime.Enabled = False
+        Me.txtStopTime.Location = New System.Drawing.Point(792, 371)
+        Me.txtStopTime.Name = "txtStopTime"
+        Me.txtStopTime.Size = New System.Drawing.Size(133, 20)
+        Me.txtStopTime.TabIndex = 8
         '
         'btnStop
         '
@@ -444,9 +444,9 @@ Partial Class frmTyping
         Me.btnTrophy.UseVisualStyleBackColor = True
         Me.btnTrophy.Visible = False
         '
-        'Timer1
+        'tmrTrophy
         '
-        Me.Timer1.Interval = 5000
+        Me.tmrTrophy.Interval = 5000
         '
         'lblSize
         '
@@ -593,8 +593,8 @@ Partial Class frmTyping
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.btnAdd)
         Me.Controls.Add(Me.btnStop)
-        Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.txtStopTime)
+        Me.Controls.Add(Me.txtStartTime)
         Me.Controls.Add(Me.btnRestart)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.txtTimeTaken)
@@ -619,8 +619,8 @@ Partial Class frmTyping
     Friend WithEvents txtTimeTaken As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btnRestart As System.Windows.Forms.Button
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtStartTime As System.Windows.Forms.TextBox
+    Friend WithEvents txtStopTime As System.Windows.Forms.TextBox
     Friend WithEvents btnStop As System.Windows.Forms.Button
     Friend WithEvents btnAdd As System.Windows.Forms.Button
     Friend WithEvents btnSave As System.Windows.Forms.Button
@@ -651,7 +651,7 @@ Partial Class frmTyping
     Friend WithEvents lblBest As System.Windows.Forms.Label
     Friend WithEvents txtBestTime As System.Windows.Forms.TextBox
     Friend WithEvents btnTrophy As System.Windows.Forms.Button
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tmrTrophy As System.Windows.Forms.Timer
     Friend WithEvents lblSize As System.Windows.Forms.Label
     Friend WithEvents chkDelete As System.Windows.Forms.CheckBox
     Friend WithEvents Label7 As System.Windows.Forms.Label

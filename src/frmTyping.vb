@@ -131,7 +131,7 @@ Public Class frmTyping
             tmrProg.Enabled = True
             'character typed - start the clock.
             strStart = DateTime.Now.ToString("yyyy.MM.dd HH:mm:ss:fff")
-            TextBox1.Text = strStart
+            txtStartTime.Text = strStart
             dblStart = ConvertMilliseconds(strStart)
         End If
         'check if the back space has been pressed
@@ -153,7 +153,7 @@ Public Class frmTyping
             tmrProg.Enabled = False
             dteEnd = Now
             strEnd = DateTime.Now.ToString("yyyy.MM.dd HH:mm:ss:fff")
-            TextBox2.Text = strEnd
+            txtStopTime.Text = strEnd
             dblEnd = ConvertMilliseconds(strEnd)
             txtTimeTaken.Text = Format((dblEnd - dblStart) / 1000, "######0.000")
             txtWPM.Text = Format(CDbl(txtwords.Text) / ((dblEnd - dblStart) / 1000 / 60), "###0.0")
@@ -201,10 +201,10 @@ Public Class frmTyping
                     If blnShowTrophy Then 'is the option to show the trophy
                         btnTrophy.Visible = True
                     End If
-                    Timer1.Interval = intTrophySeconds * 1000
-                    Timer1.Enabled = True
+                    tmrTrophy.Interval = intTrophySeconds * 1000
+                    tmrTrophy.Enabled = True
                     Dim ctr As Integer = 0
-                    Do While Timer1.Enabled = True
+                    Do While tmrTrophy.Enabled = True
                         Application.DoEvents()
                         If ctr = 0 Then
                             If Len(Trim(strBestSoundFile)) > 0 Then
@@ -251,7 +251,7 @@ Public Class frmTyping
     Private Sub Start_Clock()
         blnBack = False
         'turn off the trophy picture, stop the timer if it is running. Turn off the time displayed.
-        Timer1.Enabled = False
+        tmrTrophy.Enabled = False
         txtMaster.Text = strMaster
         txtWPM.Text = ""
         intStartText = 1
@@ -649,10 +649,10 @@ Public Class frmTyping
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
+    Private Sub tmrTrophy_Tick(sender As System.Object, e As System.EventArgs) Handles tmrTrophy.Tick
         'turn off the picture and stop the timer.
         btnTrophy.Visible = False
-        Timer1.Enabled = False
+        tmrTrophy.Enabled = False
     End Sub
 
     Private Sub txtTimeTaken_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtTimeTaken.TextChanged
