@@ -719,30 +719,30 @@ Public Class frmTyping
                 End Try
 
             Else
-                Dim strSoundtoPlay As String = ""
+                Dim strPictureToShow As String = ""
                 If BestPicturesArray.Count > 0 Then
                     'First try to determine if there is a picture with the current user name as a file name.
                     Dim strFile As String
                     For Each strFile In System.IO.Directory.GetFiles(strBestPictureFile)
                         Select Case True
                             Case UCase(strFile).Contains(UCase(strLoginName & ".JPG"))
-                                strSoundtoPlay = strFile
+                                strPictureToShow = strFile
                                 Exit For
                             Case UCase(strFile).Contains(UCase(strLoginName & ".BMP"))
-                                strSoundtoPlay = strFile
+                                strPictureToShow = strFile
                                 Exit For
                             Case UCase(strFile).Contains(UCase(strLoginName & ".ICO"))
-                                strSoundtoPlay = strFile
+                                strPictureToShow = strFile
                                 Exit For
                             Case UCase(strFile).Contains(UCase(strLoginName & ".GIF"))
-                                strSoundtoPlay = strFile
+                                strPictureToShow = strFile
                                 Exit For
                             Case UCase(strFile).Contains(UCase(strLoginName & ".WMF"))
-                                strSoundtoPlay = strFile
+                                strPictureToShow = strFile
                                 Exit For
                         End Select
                     Next
-                    If Len(strSoundtoPlay) = 0 Then
+                    If Len(strPictureToShow) = 0 Then
                         'display a picture file at random
                         Randomize()
                         Dim no As Integer = Int((BestPicturesArray.Count * Rnd()) + 1)
@@ -752,9 +752,9 @@ Public Class frmTyping
                         ElseIf no > BestPicturesArray.Count - 1 Then
                             no = BestPicturesArray.Count - 1
                         End If
-                        strSoundtoPlay = BestPicturesArray(no)
+                        strPictureToShow = BestPicturesArray(no)
                     End If
-                    Dim frm As New frmImages(strSoundtoPlay, intPictureSeconds)
+                    Dim frm As New frmImages(strPictureToShow, intPictureSeconds)
                     frm.ShowDialog()
 
                 End If
@@ -773,28 +773,28 @@ Public Class frmTyping
             End Try
         ElseIf BestMoviesArray.Count > 0 Then
             'Display a movie
-            Dim strSoundtoPlay As String = ""
+            Dim strMovieToPlay As String = ""
             Dim strFile As String
             For Each strFile In System.IO.Directory.GetFiles(strBestMovieFile)
                 Select Case True
                     Case UCase(strFile).Contains(UCase(strLoginName & ".WMV"))
-                        strSoundtoPlay = strFile
+                        strMovieToPlay = strFile
                         Exit For
                     Case UCase(strFile).Contains(UCase(strLoginName & ".AVI"))
-                        strSoundtoPlay = strFile
+                        strMovieToPlay = strFile
                         Exit For
                     Case UCase(strFile).Contains(UCase(strLoginName & ".MPE"))
-                        strSoundtoPlay = strFile
+                        strMovieToPlay = strFile
                         Exit For
                     Case UCase(strFile).Contains(UCase(strLoginName & ".PEG"))
-                        strSoundtoPlay = strFile
+                        strMovieToPlay = strFile
                         Exit For
                     Case UCase(strFile).Contains(UCase(strLoginName & ".MPG"))
-                        strSoundtoPlay = strFile
+                        strMovieToPlay = strFile
                         Exit For
                 End Select
             Next
-            If Len(strSoundtoPlay) = 0 Then
+            If Len(strMovieToPlay) = 0 Then
                 Randomize()
                 Dim no As Integer = Int((BestMoviesArray.Count * Rnd()) + 1)
                 no -= 1
@@ -803,9 +803,9 @@ Public Class frmTyping
                 ElseIf no > BestMoviesArray.Count - 1 Then
                     no = BestMoviesArray.Count - 1
                 End If
-                strSoundtoPlay = BestMoviesArray(no)
+                strMovieToPlay = BestMoviesArray(no)
             End If
-            Dim frm As New frmavi(strSoundtoPlay)
+            Dim frm As New frmavi(strMovieToPlay)
             frm.ShowDialog()
         End If
     End Sub
