@@ -119,7 +119,6 @@ Public Class frmTyping
             blnMove = False
             txtMaster.Text = Mid(strMaster, intStartText)
             'ensure the cursor enters the txtEntry Field at the point where the last character is
-            intChr = Len(txtEntry.Text)
             txtEntry.Select(txtEntry.Text.Length, 1)
         End If
         'determine how many characters there have been input
@@ -270,10 +269,8 @@ Public Class frmTyping
 
     Private Function ConvertMilliseconds(strTime As String) As Double
         Dim strWork As String
-        Dim strHrsMinSec As String
         strWork = Strings.Right(strTime, 12)
-        strHrsMinSec = Mid(strTime, 10, 3)
-        ConvertMilliseconds = Convert.ToDouble(Mid(strWork, 10, 3)) + Convert.ToDouble((CDbl(Mid(strWork, 7, 2))) * 1000) + Convert.ToDouble((CDbl(Mid(strWork, 4, 2)) * 60 * 1000)) + Convert.ToDouble(CDbl(Strings.Left(strWork, 2)) * 60 * 60 * 1000) + DateSerial(Strings.Left(strTime, 4), Mid(strTime, 6, 2), Mid(strTime, 9, 2)).ToOADate() * 24 * 60 * 60 * 1000
+        ConvertMilliseconds = Convert.ToDouble(Mid(strWork, 10, 3)) + CDbl(Mid(strWork, 7, 2)) * 1000 + CDbl(Mid(strWork, 4, 2)) * 60 * 1000 + CDbl(Strings.Left(strWork, 2)) * 60 * 60 * 1000 + DateSerial(Strings.Left(strTime, 4), Mid(strTime, 6, 2), Mid(strTime, 9, 2)).ToOADate() * 24 * 60 * 60 * 1000
     End Function
 
     Private Sub btnRestart_Click(sender As System.Object, e As System.EventArgs) Handles btnRestart.Click
@@ -616,7 +613,6 @@ Public Class frmTyping
 
     Private Sub btnHistory_Click(sender As System.Object, e As System.EventArgs) Handles btnHistory.Click
         'display the history form.
-        Dim frmus As frmHistory = New frmHistory
         frmHistory.Show()
     End Sub
 
@@ -686,7 +682,6 @@ Public Class frmTyping
 
     End Sub
     Private Sub PlayBestsound()
-        Dim strNoFiles As New ArrayList
         If System.IO.File.Exists(strBestSoundFile) Then
             Try
                 My.Computer.Audio.Play(strBestSoundFile)
